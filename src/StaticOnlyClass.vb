@@ -1,0 +1,6 @@
+Public NotInheritable Class StaticOnlyClass
+
+    Private Sub New()
+    End Sub
+
+End Class
