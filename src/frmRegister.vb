@@ -122,7 +122,7 @@ Public Class frmRegister
                     keyDate = key.ToString.Split("|"c)
 
                     If (keyDate(1) = String.Empty) Then
-                        Me.key = Replace("QRDC" & Date.Now().ToShortDateString() & "|" & Date.Now.AddDays(15).ToShortDateString(), vbCrLf, "")
+                        Me.key = Replace("QRDC|" & Date.Now().ToShortDateString() & "|" & Date.Now.AddDays(15).ToShortDateString(), vbCrLf, "")
                         Dim sWriter As New System.IO.StreamWriter(keyFile)
                         sWriter.Write(key)
                         sWriter.Close()

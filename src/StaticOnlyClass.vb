@@ -1,6 +1,0 @@
-Public NotInheritable Class StaticOnlyClass
-
-    Private Sub New()
-    End Sub
-
-End Class
