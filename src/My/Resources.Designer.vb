@@ -2,16 +2,19 @@ Option Strict On
 Option Explicit On
 
 
-'''<summary>
-'''  A strongly-typed resource class, for looking up localized strings, etc.
-'''</summary>
-<Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "2.0.0.0"),  _
- Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
- Global.Microsoft.VisualBasic.HideModuleNameAttribute()>  _
-Friend Module Resources
+Namespace My.Resources
     
-    Private resourceMan As Global.System.Resources.ResourceManager
+    '''<summary>
+    '''  A strongly-typed resource class, for looking up localized strings, etc.
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "2.0.0.0"),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.Microsoft.VisualBasic.HideModuleNameAttribute()>  _
+    Friend Module Resources
     
-    Private resourceCulture As Global.System.Globalization.CultureInfo
+        Private resourceMan As Global.System.Resources.ResourceManager
     
-End Module
+        Private resourceCulture As Global.System.Globalization.CultureInfo
+    
+    End Module
+End Namespace
